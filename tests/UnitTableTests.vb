@@ -51,9 +51,7 @@ Public Class UnitTableTests
         Dim offset As Double = 5
         Assert.Equal(1.8, UnitNameToUnitParameter(Nothing, UnitTypeConstants.igUnitTemperature, "F", offset))
         Assert.Equal(-459.67, offset)
-#Disable Warning BC40000
         Assert.Equal(1000, UnitNameToUnitFactor(Nothing, UnitTypeConstants.igUnitLength, "mm"))
-#Enable Warning BC40000
     End Sub
 
     <Fact>
