@@ -549,8 +549,8 @@ New UOMUnit() With {.UnitIndex = 10, .UnitName = "kips-ft", .MKSToUnitFactor = 0
 New UOMUnit() With {.UnitIndex = 11, .UnitName = "Kg-m", .MKSToUnitFactor = 0.1019716},
 New UOMUnit() With {.UnitIndex = 12, .UnitName = "Kg-mm", .MKSToUnitFactor = 101.971621},
 New UOMUnit() With {.UnitIndex = 13, .UnitName = "Kg-cm", .MKSToUnitFactor = 10.197162},
-New UOMUnit() With {.UnitIndex = 14, .UnitName = "kN-mm", .MKSToUnitFactor = 0.000001},
-New UOMUnit() With {.UnitIndex = 15, .UnitName = "kN-cm", .MKSToUnitFactor = 0.00001}}}},
+New UOMUnit() With {.UnitIndex = 14, .UnitName = "kN-mm", .MKSToUnitFactor = 1},
+New UOMUnit() With {.UnitIndex = 15, .UnitName = "kN-cm", .MKSToUnitFactor = 0.1}}}},
 {UnitTypeConstants.igUnitLineEnergyDensity,
 New UOMTypeInfo() With {.UnitType = UnitTypeConstants.igUnitLineEnergyDensity,
 .Units = New List(Of UOMUnit) From

@@ -23,6 +23,8 @@ Public Class UnitTableTests
     Public Sub MKSToUnitValueConvertsIntoANamedUnit()
         Assert.Equal(25.4, 0.0254.MKSToUnitValue(UnitTypeConstants.igUnitLength, "mm"), 9)
         Assert.Equal("25.40 mm", 0.0254.MKSToUnitValue(UnitTypeConstants.igUnitLength, "mm", 2))
+        Assert.Equal(1, 1.0.MKSToUnitValue(UnitTypeConstants.igUnitMoment, "kN-mm"), 9)
+        Assert.Equal(0.1, 1.0.MKSToUnitValue(UnitTypeConstants.igUnitMoment, "kN-cm"), 9)
     End Sub
 
     <Fact>
