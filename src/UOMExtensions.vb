@@ -645,8 +645,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
             End Get
         End Property
         ''' <summary>
-        ''' Positions in this list are what CurrentValueToUnitParameter indexes with the
-        ''' document's unit number.
+        ''' CurrentValueToUnitParameter finds the document's unit number here by UnitIndex.
         ''' </summary>
         Public Property Units() As List(Of UOMUnit)
 
@@ -1030,15 +1029,15 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         unitOffset = 0
         Dim utype As UOMExtensions.UOMTypeInfo = UOMLookupData.Values(unitType)
         Dim idx As Integer = 0
-        ' For types flagged SEHasUOM = False the document is never asked, and position 0 is
+        ' For types flagged SEHasUOM = False the document is never asked, and unit number 0 is
         ' used. Those types all hold a single unit.
         If utype.SEHasUOM Then
             idx = UOMExtensions.ItemByType(thisUOMs, unitType).Units
         End If
-        ' The document's current Units value is used directly as a position in the Units list.
-        ' It is not matched against UnitIndex. A value past the end of the list throws
-        ' ArgumentOutOfRangeException from the List indexer.
-        Dim u As UOMExtensions.UOMUnit = utype.Units(idx)
+        ' The document's current Units value is matched against UnitIndex, not taken as a list
+        ' position, since Angle holds two units with UnitIndex 6. A value that no unit has
+        ' throws ArgumentOutOfRangeException from the List indexer.
+        Dim u As UOMExtensions.UOMUnit = utype.Units(utype.Units.FindIndex(Function(x) x.UnitIndex = idx))
         ' Callers convert with MKS * factor + offset. For 300 K and F this is 300 * 1.8 -
         ' 459.67 = 80.33. To go back from the unit to MKS, use (unitValue - offset) / factor.
         unitOffset = u.MKSToUnitOffset

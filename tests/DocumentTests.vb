@@ -42,6 +42,9 @@ Public Class DocumentTests
         Assert.Equal(1.8, document.CurrentValueToUnitParameter(UnitTypeConstants.igUnitTemperature, offset))
         Assert.Equal(-459.67, offset)
         Assert.Equal(1.8, document.CurrentValueToUnitFactor(UnitTypeConstants.igUnitTemperature))
+        Dim angles As UnitsOfMeasure = New StandInUnitsOfMeasure(FromTable(UnitTypeConstants.igUnitAngle))
+        angles.SetUnit(UnitTypeConstants.igUnitAngle, "'")
+        Assert.Equal(3437.7467707849396, angles.CurrentValueToUnitFactor(UnitTypeConstants.igUnitAngle))
     End Sub
 
     <Fact>
