@@ -1,8 +1,6 @@
 Imports SolidEdgeFramework_VALRETIA
 Imports SolidEdgeFramework = SolidEdgeFramework_VALRETIA
 
-Imports VALRETIA.SolidEdge.Basic.UOMExtensions
-
 ''' <summary>
 ''' extension methods for working with the solid edge units of measurement 
 ''' </summary>
@@ -744,7 +742,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
             Return ListOfNames
         End If
 
-        u = Basic.UOMExtensions.ItemByType(thisUOMs, unitType)
+        u = ItemByType(thisUOMs, unitType)
 
         If u Is Nothing Then
             ' A type the document does not carry gives an empty list.
@@ -763,7 +761,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         Do
             ' The unit object is fetched again on every pass before its Units value is
             ' written.
-            u = Basic.UOMExtensions.ItemByType(thisUOMs, unitType)
+            u = ItemByType(thisUOMs, unitType)
             u.Units = ui
             uname_next = thisUOMs.FormatUnit(unitType, 1.234, 2).ToString()
 
@@ -799,7 +797,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     End Function
 
     <Runtime.CompilerServices.Extension>
-    Public Function GetUnitInfo(thisUOMs As SolidEdgeFramework.UnitsOfMeasure, ByVal unitType As SolidEdgeFramework.UnitTypeConstants, ByVal unitName As String) As UOMExtensions.UOMUnit
+    Public Function GetUnitInfo(thisUOMs As SolidEdgeFramework.UnitsOfMeasure, ByVal unitType As SolidEdgeFramework.UnitTypeConstants, ByVal unitName As String) As UOMUnit
         ' Same lookup as HasUnit; the document is not consulted. Returns Nothing when the name
         ' is not found.
         Return UomLookupUnit(unitType, unitName)
@@ -818,14 +816,14 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         ' SetUnit writes the entry's UnitIndex into the document, so the index must be the
         ' number the document uses for that unit. A type flagged SEHasUOM = False is skipped
         ' silently: no exception and no change.
-        Dim t As UOMExtensions.UOMTypeInfo = UOMLookupData.Values(unitType)
+        Dim t As UOMTypeInfo = UOMLookupData.Values(unitType)
 
         If t.SEHasUOM Then
 
             ' ItemByType returns Nothing when the document has no unit of this type, so the
             ' assignment below needs that type to be present.
-            Dim uom_be As SolidEdgeFramework.UnitOfMeasure = UOMExtensions.ItemByType(thisUOMs, unitType)
-            Dim u As UOMExtensions.UOMUnit = t.UnitByName(unitName)
+            Dim uom_be As SolidEdgeFramework.UnitOfMeasure = ItemByType(thisUOMs, unitType)
+            Dim u As UOMUnit = t.UnitByName(unitName)
             ' An unknown or mismatched name throws IndexOutOfRangeException before anything in
             ' the document is changed.
             If u Is Nothing Then
@@ -851,7 +849,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         End If
 
         ' The unit object is read only for the exception message below.
-        Dim u As SolidEdgeFramework.UnitOfMeasure = Basic.UOMExtensions.ItemByType(thisUOMs, unitType)
+        Dim u As SolidEdgeFramework.UnitOfMeasure = ItemByType(thisUOMs, unitType)
 
         Dim u_split() As String
 
@@ -1027,17 +1025,17 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         ' The offset is cleared first, so a caller never keeps a stale offset from an earlier
         ' call, even if a later step throws.
         unitOffset = 0
-        Dim utype As UOMExtensions.UOMTypeInfo = UOMLookupData.Values(unitType)
+        Dim utype As UOMTypeInfo = UOMLookupData.Values(unitType)
         Dim idx As Integer = 0
         ' For types flagged SEHasUOM = False the document is never asked, and unit number 0 is
         ' used. Those types all hold a single unit.
         If utype.SEHasUOM Then
-            idx = UOMExtensions.ItemByType(thisUOMs, unitType).Units
+            idx = ItemByType(thisUOMs, unitType).Units
         End If
         ' The document's current Units value is matched against UnitIndex, not taken as a list
         ' position, since Angle holds two units with UnitIndex 6. A value that no unit has
         ' throws ArgumentOutOfRangeException from the List indexer.
-        Dim u As UOMExtensions.UOMUnit = utype.Units(utype.Units.FindIndex(Function(x) x.UnitIndex = idx))
+        Dim u As UOMUnit = utype.Units(utype.Units.FindIndex(Function(x) x.UnitIndex = idx))
         ' Callers convert with MKS * factor + offset. For 300 K and F this is 300 * 1.8 -
         ' 459.67 = 80.33. To go back from the unit to MKS, use (unitValue - offset) / factor.
         unitOffset = u.MKSToUnitOffset
@@ -1077,7 +1075,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         If unitName = "" Then
             Return 0
         Else
-            Dim u As UOMExtensions.UOMUnit = UOMLookupData.Values(unitType).UnitByName(unitName)
+            Dim u As UOMUnit = UOMLookupData.Values(unitType).UnitByName(unitName)
             ' An unknown name also leaves factor and offset at 0, so a zero factor means "not
             ' found" to the caller.
             If u IsNot Nothing Then
@@ -1119,7 +1117,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         ' The unit is looked up before the empty-name test below. No unit in the table is
         ' named "", so an unknown or empty name throws IndexOutOfRangeException here.
         ' UnitNameToUnitParameter returns 0 instead.
-        Dim u As UOMExtensions.UOMUnit = UOMLookupData.Values(unitType).UnitByName(unitName)
+        Dim u As UOMUnit = UOMLookupData.Values(unitType).UnitByName(unitName)
         If u Is Nothing Then
             Throw New IndexOutOfRangeException("Unit type unknown")
         End If
@@ -1204,7 +1202,7 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     Function AllTypeNames(thisUOMType As SolidEdgeFramework.UnitTypeConstants) As String()
         ' The argument is not used. The result lists every enum name, including Null and
         ' Empty, whether or not the document carries that type.
-        Dim names() As String = System.[Enum].GetNames(GetType(SolidEdgeFramework.UnitTypeConstants))
+        Dim names() As String = System.Enum.GetNames(GetType(SolidEdgeFramework.UnitTypeConstants))
         For i As Integer = 0 To names.Count() - 1
             ' Each name loses its first six characters, the "igUnit" prefix.
             names(i) = names(i).Substring(6)
@@ -1221,9 +1219,9 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     ''' <param name="unitName"></param>
     ''' <returns>the unit info for the type and name supplied</returns>
     ''' <remarks></remarks>
-    Private Function UomLookupUnit(uomType As SolidEdgeFramework.UnitTypeConstants, ByVal unitName As String) As UOMExtensions.UOMUnit
+    Private Function UomLookupUnit(uomType As SolidEdgeFramework.UnitTypeConstants, ByVal unitName As String) As UOMUnit
         ' A Nothing result here gives Nothing back, the same as an unknown unit name.
-        Dim i As UOMExtensions.UOMTypeInfo = UOMLookupData.Values(uomType)
+        Dim i As UOMTypeInfo = UOMLookupData.Values(uomType)
         If i Is Nothing Then
             Return Nothing
         Else
