@@ -750,35 +750,35 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         End If
 
         ' The document's current unit index is kept here so it can be restored after probing.
-        Dim ic As Integer = u.Units
-        Dim uname As String = ""
-        Dim uname_next As String
-        Dim ui As Integer = 0
+        Dim savedIndex As Integer = u.Units
+        Dim previousText As String = ""
+        Dim text As String
+        Dim index As Integer = 0
 
-        ' Each pass writes index ui into the document and reads back the formatted text. The
+        ' Each pass writes the next index into the document and reads back the formatted text. The
         ' loop stops at the first index whose text equals the previous one, or once index 50
         ' has been tried.
         Do
             ' The unit object is fetched again on every pass before its Units value is
             ' written.
             u = ItemByType(thisUOMs, unitType)
-            u.Units = ui
-            uname_next = thisUOMs.FormatUnit(unitType, 1.234, 2).ToString()
+            u.Units = index
+            text = thisUOMs.FormatUnit(unitType, 1.234, 2).ToString()
 
-            ' On the first pass uname is still empty, so index 0 is always added.
-            If String.IsNullOrEmpty(uname) Or uname_next <> uname Then
+            ' On the first pass previousText is still empty, so index 0 is always added.
+            If String.IsNullOrEmpty(previousText) Or text <> previousText Then
                 ListOfNames.Add(CurrentUnitName(thisUOMs, unitType))
-                uname = uname_next
-                ui += 1
+                previousText = text
+                index += 1
             Else
                 Exit Do
             End If
 
-        Loop While ui <= 50
+        Loop While index <= 50
 
         ' The index saved before the loop is written back, so the document returns to the unit
         ' it had on entry.
-        u.Units = ic
+        u.Units = savedIndex
         Return ListOfNames
     End Function
 
@@ -816,20 +816,20 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
         ' SetUnit writes the entry's UnitIndex into the document, so the index must be the
         ' number the document uses for that unit. A type flagged SEHasUOM = False is skipped
         ' silently: no exception and no change.
-        Dim t As UOMTypeInfo = UOMLookupData.Values(unitType)
+        Dim typeInfo As UOMTypeInfo = UOMLookupData.Values(unitType)
 
-        If t.SEHasUOM Then
+        If typeInfo.SEHasUOM Then
 
             ' ItemByType returns Nothing when the document has no unit of this type, so the
             ' assignment below needs that type to be present.
-            Dim uom_be As SolidEdgeFramework.UnitOfMeasure = ItemByType(thisUOMs, unitType)
-            Dim u As UOMUnit = t.UnitByName(unitName)
+            Dim uom As SolidEdgeFramework.UnitOfMeasure = ItemByType(thisUOMs, unitType)
+            Dim u As UOMUnit = typeInfo.UnitByName(unitName)
             ' An unknown or mismatched name throws IndexOutOfRangeException before anything in
             ' the document is changed.
             If u Is Nothing Then
                 Throw New IndexOutOfRangeException()
             End If
-            uom_be.Units = u.UnitIndex
+            uom.Units = u.UnitIndex
         End If
     End Sub
 
@@ -1221,11 +1221,11 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     ''' <remarks></remarks>
     Private Function UomLookupUnit(uomType As SolidEdgeFramework.UnitTypeConstants, ByVal unitName As String) As UOMUnit
         ' A Nothing result here gives Nothing back, the same as an unknown unit name.
-        Dim i As UOMTypeInfo = UOMLookupData.Values(uomType)
-        If i Is Nothing Then
+        Dim typeInfo As UOMTypeInfo = UOMLookupData.Values(uomType)
+        If typeInfo Is Nothing Then
             Return Nothing
         Else
-            Return i.UnitByName(unitName)
+            Return typeInfo.UnitByName(unitName)
         End If
     End Function
     ''' <summary>
@@ -1239,21 +1239,21 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     Private Function ValueFromFormatUnitString(ByVal FormatedValue As String) As Double
         Dim v As Double
 
-        Dim vi() As String = FormatedValue.Split(" "c)
+        Dim words() As String = FormatedValue.Split(" "c)
 
         ' With exactly two words, such as "123 mm", the first word is the number.
-        If vi.Count = 2 Then
+        If words.Count = 2 Then
             'there is a value and a units
-            Double.TryParse(vi(0), v)
+            Double.TryParse(words(0), v)
         Else
             'handle the multiple parameterstring ' 0' 2" 4/2
-            If vi(0).Length < 7 Then
+            If words(0).Length < 7 Then
                 'this is probably only a valid value with no unit in it
                 'no chnce of a 6 digit result either
                 Return 1
             End If
             ' A failed parse leaves v at 0, which is what is returned.
-            Double.TryParse(vi(0), v)
+            Double.TryParse(words(0), v)
         End If
         Return v
     End Function
