@@ -1112,8 +1112,6 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
     ''' <remarks>just does the conversion, does not care about user preferences</remarks>
     <Runtime.CompilerServices.Extension>
     Public Function MKSToUnitValue(value As Double, unitType As UnitTypeConstants, ByVal unitName As String) As Double
-        Dim v As Double = 0
-
         ' The unit is looked up before the empty-name test below. No unit in the table is
         ' named "", so an unknown or empty name throws IndexOutOfRangeException here.
         ' UnitNameToUnitParameter returns 0 instead.
@@ -1128,12 +1126,10 @@ New UOMUnit() With {.UnitIndex = 9, .UnitName = "R/in", .MKSToUnitFactor = 0.045
             ' The offset is added after scaling. 300 K in C is 300 * 1 - 273.15 = 26.85, and
             ' 0.0254 m in mm is 0.0254 * 1000 = 25.4.
             If u.MKSToUnitOffset <> 0 Then
-                v = value * u.MKSToUnitFactor + u.MKSToUnitOffset
+                Return value * u.MKSToUnitFactor + u.MKSToUnitOffset
             Else
-                v = value * u.MKSToUnitFactor
+                Return value * u.MKSToUnitFactor
             End If
-
-            Return v
         End If
     End Function
 
