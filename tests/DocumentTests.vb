@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that need a document, through the stand-in document carrying Length and Temperature.
+''' Tests that need a document, through the stand-in document carrying Length and Temperature.
 ''' </summary>
 Public Class DocumentTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that need no document: the unit table, conversions by name and type names.
+''' Tests that need no document: the unit table, conversions by name and type names.
 ''' </summary>
 Public Class UnitTableTests
 
